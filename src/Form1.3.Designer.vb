@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label_Winkel_oben As System.Windows.Forms.Label
+    Friend WithEvents Label_Winkel_unten As System.Windows.Forms.Label
+    Friend WithEvents TextBox_aussen_Winkel_oben As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_aussen_Winkel_unten As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Laenge_oben As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Laenge_unten As System.Windows.Forms.TextBox
+    Friend WithEvents Label_Laenge_unten As System.Windows.Forms.Label
+    Friend WithEvents Label_Laenge_oben As System.Windows.Forms.Label
+    Friend WithEvents Radio_InnenWinkel_unten As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio_Neigung_unten As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio_InnenWinkel_oben As System.Windows.Forms.RadioButton
+    Friend WithEvents Radio_Neigung_oben As System.Windows.Forms.RadioButton
+    Friend WithEvents TextBox_innen_Winkel_oben As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_innen_Winkel_unten As System.Windows.Forms.TextBox
+    Friend WithEvents Label_2_Firmenname As System.Windows.Forms.Label
+    Friend WithEvents Button_Ausgabe_Uebersicht As System.Windows.Forms.Button
+    Friend WithEvents Button_Ausgabe_Zuschnitte As System.Windows.Forms.Button
+    Friend WithEvents Button_Ausgabe_Deckflaeche As System.Windows.Forms.Button
+    Friend WithEvents Button_Ausgabe_Kalkul_Werte As System.Windows.Forms.Button
+    Friend WithEvents Button_neues_Projekt As System.Windows.Forms.Button
+    Friend WithEvents Button_Projekt_aufrufen As System.Windows.Forms.Button
+    Friend WithEvents Button_Projekt_speichern As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Text_Objekt_Anschrift As System.Windows.Forms.TextBox
+    Friend WithEvents Text_Objekt_Tel_Fax As System.Windows.Forms.TextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Text_Objekt_Ort As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Text_Objekt_Bemerkung_4 As System.Windows.Forms.TextBox
+    Friend WithEvents Text_Objekt_Bemerkung_3 As System.Windows.Forms.TextBox
+    Friend WithEvents Text_Objekt_Bemerkung_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents CommonDialog1Save As System.Windows.Forms.SaveFileDialog
+    Public WithEvents CommonDialog1Open As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Text_Meldefenster As TextBox
+    Friend WithEvents Radio_Einheit_cm As RadioButton
+    Friend WithEvents Radio_Einheit_mm As RadioButton
+    Friend WithEvents Text_Einheitenhinweis As TextBox
+    Friend WithEvents Label_MassEinheit As Label
+    Friend WithEvents Label5 As Label
+    Friend WithEvents Label23 As Label
+    Friend WithEvents Label3 As Label
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Button_groesser As Button
+    Friend WithEvents Button_kleiner As Button
+    Friend WithEvents Button_nach_oben As Button
+    Friend WithEvents Button_nach_unten As Button
+End Class
