@@ -374,11 +374,11 @@ Partial Public Class Form1
 #Region "Decklaechen"
         If Picture_Ausgabe_Deckflaeche.Visible = True Then
             If Radio_rechte_Seite.Checked Then
-                e.Graphics.DrawString("Decklächen der Scharen (rechte Seite, ohne Zugaben):", fette_Schrift, Brushes.Black, x1, drucker_y)
+                e.Graphics.DrawString("Deckflächen der Scharen (rechte Seite, ohne Zugaben):", fette_Schrift, Brushes.Black, x1, drucker_y)
             End If
 
             If Radio_linke_Seite.Checked Then
-                e.Graphics.DrawString("Decklächen der Scharen (linke Seite, ohne Zugaben):", fette_Schrift, Brushes.Black, x1, drucker_y)
+                e.Graphics.DrawString("Deckflächen der Scharen (linke Seite, ohne Zugaben):", fette_Schrift, Brushes.Black, x1, drucker_y)
             End If
 
             Dim s_alpha_D, s_beta_D As Single
@@ -616,7 +616,7 @@ Partial Public Class Form1
                     If NGAUB > 0 Then
                         e.Graphics.DrawString("Nr" & Str(skizzenfaktor_D) & ", Br:" & Str(Int(ScharBreite * Rund_fak + 0.5) / Rund_fak), fett_Schrift, Brushes.Black, x_r_D_aussen, xu_D_aussen - 20)
                     Else
-                        e.Graphics.DrawString("Nr" & Str(skizzenfaktor_D) & ", Br:" & Str(Int(ScharBreite * 10 + 0.5) / 10), fett_Schrift, Brushes.Black, x_r_D_aussen, ycr_D_aussen - 20)
+                        e.Graphics.DrawString("Nr" & Str(skizzenfaktor_D) & ", Br:" & Str(Int(ScharBreite * Rund_fak + 0.5) / Rund_fak), fett_Schrift, Brushes.Black, x_r_D_aussen, ycr_D_aussen - 20)
                     End If
 
                     Laenge_y_fert_D = ycl_D_aussen - ycr_D_aussen
@@ -713,7 +713,7 @@ Partial Public Class Form1
                         If skizzenfaktor_D <> anzahl_scharen_D Then
                             e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak + 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (ycl_D_aussen + ykorr_Diff_unt) * -1, yo_D_aussen + 2)
                         Else
-                            e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak - 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (xu_D_aussen + ykorr_Diff_ob + 30) * -1, xo_D_aussen + 2)
+                            e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak + 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (xu_D_aussen + ykorr_Diff_ob + 30) * -1, xo_D_aussen + 2)
                         End If
                     End If
                     If NGAUB < 0 And NDACH = 0 Then
@@ -900,7 +900,7 @@ Partial Public Class Form1
                         If skizzenfaktor_D <> anzahl_scharen_D Then
                             e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak + 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (ycl_D_aussen + ykorr_Diff_unt) * -1, yo_D_aussen - 13)
                         Else
-                            e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak - 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (xu_D_aussen + ykorr_Diff_ob + 30) * -1, xo_D_aussen - 13)
+                            e.Graphics.DrawString(Str(Int(breite_y_aB_D * Rund_fak + 0.5) / Rund_fak), Drucker_Schrift, Brushes.Red, (xu_D_aussen + ykorr_Diff_ob + 30) * -1, xo_D_aussen - 13)
                         End If
                     End If
                     If NGAUB < 0 And NDACH = 0 Then

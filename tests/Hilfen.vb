@@ -46,16 +46,20 @@ Friend Module Hilfen
         ziel.GetType().GetMethod(methode, Alle, Nothing, {args.GetType()}, Nothing).Invoke(ziel, {args})
     End Sub
 
+    ''' <summary>A mouse click: the control takes the focus, which the box that had it loses first.</summary>
     Sub Klicken(knopf As Control)
+        knopf.Focus()
         Ausloesen(knopf, "OnClick", EventArgs.Empty)
     End Sub
 
     Sub Maus(ziel As Control)
+        ziel.Focus()
         Ausloesen(ziel, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
     End Sub
 
     ''' <summary>Types a new value into a box and leaves it, which starts the recalculation.</summary>
     Sub Eingeben(feld As TextBox, wert As String)
+        feld.Focus()
         feld.Text = wert
         Ausloesen(feld, "OnLostFocus", EventArgs.Empty)
     End Sub
@@ -80,57 +84,57 @@ Friend Module Hilfen
         Return bild
     End Function
 
-    ''' <summary>Ink of a pixel: 0 on white, up to 255 for black or red.</summary>
-    Private Function Tinte(bild As Bitmap, x As Integer, y As Integer) As Integer
-        Return 255 - bild.GetPixel(x, y).G
-    End Function
-
-    Function Tintenmenge(bild As Bitmap) As Integer
-        Dim n = 0
+    ''' <summary>Ink of each pixel: 0 on white, up to 255 for black or red.</summary>
+    Private Function Tinte(bild As Bitmap) As Integer(,)
+        Dim daten = bild.LockBits(New Rectangle(0, 0, bild.Width, bild.Height), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+        Dim roh(bild.Width * bild.Height - 1) As Integer
+        Runtime.InteropServices.Marshal.Copy(daten.Scan0, roh, 0, roh.Length)
+        bild.UnlockBits(daten)
+        Dim t(bild.Width - 1, bild.Height - 1) As Integer
         For y = 0 To bild.Height - 1
             For x = 0 To bild.Width - 1
-                If Tinte(bild, x, y) > 100 Then n += 1
+                t(x, y) = 255 - ((roh(y * bild.Width + x) >> 8) And 255)
             Next
         Next
-        Return n
+        Return t
     End Function
 
     ''' <summary>
-    ''' True when the text stands somewhere in the bitmap exactly as DrawString draws it in this font,
-    ''' upright or turned by 270 degrees as the dimension labels are.
+    ''' True when the text stands somewhere in the bitmap as DrawString draws it in this font (Arial 8
+    ''' by default), upright or turned by 270 degrees as the dimension labels are: every inked pixel of
+    ''' the text is found, while lines crossing it are let be. Glyphs land on whole pixels, so the text
+    ''' is tried at ten sub-pixel starts.
     ''' </summary>
     Function Zeigt(bild As Bitmap, text As String, Optional schrift As Font = Nothing, Optional gedreht As Boolean = False) As Boolean
         If schrift Is Nothing Then schrift = New Font("Arial", 8)
-        Dim muster As New Bitmap(300, 300)
-        Using g = Graphics.FromImage(muster)
-            g.Clear(Color.White)
-            If gedreht Then g.RotateTransform(270) : g.DrawString(text, schrift, Brushes.Black, -250, 20) Else g.DrawString(text, schrift, Brushes.Black, 20, 20)
-        End Using
-        Dim x0 = 300, y0 = 300, x1 = -1, y1 = -1
-        For y = 0 To 299
-            For x = 0 To 299
-                If Tinte(muster, x, y) > 0 Then x0 = Math.Min(x0, x) : y0 = Math.Min(y0, y) : x1 = Math.Max(x1, x) : y1 = Math.Max(y1, y)
+        Dim b = Tinte(bild)
+        For phase = 0 To 9
+            Dim muster As New Bitmap(400, 400)
+            Using g = Graphics.FromImage(muster)
+                g.Clear(Color.White)
+                If gedreht Then g.RotateTransform(270)
+                g.DrawString(text, schrift, Brushes.Black, If(gedreht, -380, 20) + phase / 10.0F, 20)
+            End Using
+            If Findet(b, Tinte(muster)) Then Return True
+        Next
+        Return False
+    End Function
+
+    Private Function Findet(b As Integer(,), m As Integer(,)) As Boolean
+        Dim x0 = 400, y0 = 400, x1 = -1, y1 = -1, ax = 0, ay = 0
+        For y = 0 To 399
+            For x = 0 To 399
+                If m(x, y) > 0 Then x0 = Math.Min(x0, x) : y0 = Math.Min(y0, y) : x1 = Math.Max(x1, x) : y1 = Math.Max(y1, y)
+                If m(x, y) > m(ax, ay) Then ax = x : ay = y
             Next
         Next
-        Dim w = x1 - x0 + 1, h = y1 - y0 + 1
-        Dim m(w - 1, h - 1) As Integer
-        For y = 0 To h - 1
-            For x = 0 To w - 1
-                m(x, y) = Tinte(muster, x0 + x, y0 + y)
-            Next
-        Next
-        Dim b(bild.Width - 1, bild.Height - 1) As Integer
-        For y = 0 To bild.Height - 1
-            For x = 0 To bild.Width - 1
-                b(x, y) = Tinte(bild, x, y)
-            Next
-        Next
-        For by = 0 To bild.Height - h
-            For bx = 0 To bild.Width - w
+        For by = 0 To b.GetLength(1) - 1 - (y1 - y0)
+            For bx = 0 To b.GetLength(0) - 1 - (x1 - x0)
+                If Math.Abs(b(bx + ax - x0, by + ay - y0) - m(ax, ay)) > 80 Then Continue For
                 Dim passt = True
-                For y = 0 To h - 1
-                    For x = 0 To w - 1
-                        If Math.Abs(b(bx + x, by + y) - m(x, y)) > 40 Then passt = False : Exit For
+                For y = y0 To y1
+                    For x = x0 To x1
+                        If m(x, y) > 60 AndAlso Math.Abs(b(bx + x - x0, by + y - y0) - m(x, y)) > 80 Then passt = False : Exit For
                     Next
                     If Not passt Then Exit For
                 Next
@@ -139,15 +143,71 @@ Friend Module Hilfen
         Next
         Return False
     End Function
+
+    Function Tintenmenge(bild As Bitmap) As Integer
+        Dim n = 0
+        For Each wert In Tinte(bild)
+            If wert > 100 Then n += 1
+        Next
+        Return n
+    End Function
 End Module
 
 Friend Module Vorlagen
-    ''' <summary>The text of a project file in the program's format, for three lengths.</summary>
-    Function Vorlage(name As String, vorn As Single, oben As Single, unten As Single, Optional kopf As String = Kopfzeile) As String
+    ''' <summary>The text of a project file in the program's format, for three lengths, in cm or mm.</summary>
+    Function Vorlage(name As String, vorn As Single, oben As Single, unten As Single, Optional mm As Boolean = False, Optional kopf As String = Kopfzeile) As String
+        Dim masse = If(mm, {" 400", " 45", " 35", " 5", " 325", " 45", " 30", " 20", " 325", "rechts", "nach vorn", " mm", " 0"},
+                           {" 60", " 4.5", " 3.5", " .5", " 52.5", " 4.5", " 3", " 2", " 52.5", "rechts", "nach vorn", " cm", " 0"})
         Return String.Join(vbCrLf, {kopf, name, "Weg 1", "Ort", "Tel", "B1", "B2", "B3", "B4",
-            "drei Seiten", "Gauben-Neigung", "Dach-Neigung",
-            Str(vorn), Str(oben), Str(unten), " 0", " 0", " 90", " 90",
-            " 60", " 4.5", " 3.5", " .5", " 52.5", " 4.5", " 3", " 2", " 52.5",
-            "rechts", "nach vorn", " cm", " 0"}) & vbCrLf
+            "drei Seiten", "Gauben-Neigung", "Dach-Neigung", Str(vorn), Str(oben), Str(unten), " 0", " 0", " 90", " 90"}.Concat(masse)) & vbCrLf
     End Function
+
+    ''' <summary>Mode "Länge der Vorderseite und beide Winkel vorn" with the given length and pitches.</summary>
+    Sub Winkelmodus(f As Form1, vorn As String, oben As String, unten As String)
+        f.Radio_vorn_plus_2Winkel.Checked = True
+        Maus(f.Radio_vorn_plus_2Winkel)
+        Eingeben(f.TextBox_aussen_Winkel_oben, oben)
+        Eingeben(f.TextBox_aussen_Winkel_unten, unten)
+        Eingeben(f.TextBox_Laenge_vorn, vorn)
+    End Sub
+
+    ''' <summary>A fingerprint of what the control draws, to tell two drawings apart.</summary>
+    Function Abbild(ziel As Control) As String
+        Dim bild = Zeichnen(ziel)
+        Dim sb As New Text.StringBuilder()
+        For y = 0 To bild.Height - 1
+            Dim zeile = 0L
+            For x = 0 To bild.Width - 1
+                zeile = (zeile * 31 + (bild.GetPixel(x, y).ToArgb() And &HFFFFFF)) And &HFFFFFFFFFFFFL
+            Next
+            sb.Append(zeile.ToString("x")).Append(" "c)
+        Next
+        Return sb.ToString()
+    End Function
+End Module
+
+Friend Module Ansichten
+    ''' <summary>
+    ''' Each button beside an output view changes its drawing: zoom, spacing, the four shifts (with
+    ''' 10-fach a larger one), the three alignments; "zurücksetzen" brings back the first drawing.
+    ''' </summary>
+    Sub Anpassungen_pruefen(f As Form1, bild As PictureBox)
+        Dim anfang = Abbild(bild)
+        For Each knopf In {f.Button_groesser, f.Button_kleiner, f.Button_AzwS_plus, f.Button_AzwS_minus,
+                           f.Button_nach_links, f.Button_nach_rechts, f.Button_nach_oben, f.Button_nach_unten,
+                           f.Button_oben_ausrichten, f.Button_unten_ausrichten, f.Button_mittig_ausrichten}
+            Dim vorher = Abbild(bild)
+            Klicken(knopf)
+            Assert.True(bild.Visible, knopf.Name)
+            Assert.NotEqual(vorher, Abbild(bild))
+        Next
+        Klicken(f.Button_nach_links)
+        Dim einfach = Abbild(bild)
+        Klicken(f.Button_nach_rechts)
+        f.Check_10_fach.Checked = True
+        Klicken(f.Button_nach_links)
+        Assert.NotEqual(einfach, Abbild(bild))
+        Klicken(f.Button_zuruecksetzen)
+        Assert.Equal(anfang, Abbild(bild))
+    End Sub
 End Module
