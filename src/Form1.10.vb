@@ -258,7 +258,7 @@ Partial Public Class Form1
 
             ' skizz_x_fenster and skizz_y_fenster are Integer, so the computed origin is
             ' rounded to a whole unit when assigned.
-            skizz_x_fenster = Skizz_X_Monitor / 2 - Skizz_skalierte_x_laenge * Skalierungsfaktor / 2 + x_verschieben
+            skizz_x_fenster = Skizz_X_Drucker / 2 - Skizz_skalierte_x_laenge * Skalierungsfaktor / 2 + x_verschieben
             skizz_y_fenster = Skizz_Y_Drucker / 2 - Skizz_skalierte_y_laenge * Skalierungsfaktor / 2 + y_verschieben
             ' A negative Gaube pitch lifts the upper side above the front corner. The origin
             ' moves down by that rise, scaled, so the top of the sketch stays inside the box.
@@ -2241,7 +2241,8 @@ Partial Public Class Form1
                     ' Band length needed to cut this strip from a rectangle. With both angles
                     ' positive, that is the front cut length plus the rise of the upper end.
                     ' Where NGAUB is 0 or negative, or NDACH is 0, the front cut length alone
-                    ' is taken. With both negative, Versatz_unten is negative and shortens it.
+                    ' is taken. With both negative, the lower end falls away toward the back, so
+                    ' the size of the negative Versatz_unten is added.
                     Bandlaenge_Schar = Laenge_A_Zuschn + Versatz_oben
                     If Radio_rechte_Seite.Checked Then
                         ' The side decides which offset goes in column C or D and c or d, so
@@ -2287,16 +2288,16 @@ Partial Public Class Form1
                 If NDACH = 0 Then
                     Bandlaenge_Schar = Laenge_A_Zuschn
                     If Radio_rechte_Seite.Checked Then
-                        e.Graphics.DrawString(Str(Int((Versatz_oben - 0.5) * 10 * -1) / 10), Drucker_Schrift, Brushes.Black, 170 * Matlistaenge + x1_Mat_vorh, drucker_y)
-                        e.Graphics.DrawString(Str(Int((breite_x_aB - 0.5) * 10 * -1) / 10), Drucker_Schrift, Brushes.Black, 360 * Matlistaenge + x1_Mat_vorh, drucker_y)
+                        e.Graphics.DrawString(Str(Int((Versatz_oben * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 170 * Matlistaenge + x1_Mat_vorh, drucker_y)
+                        e.Graphics.DrawString(Str(Int((breite_x_aB * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 360 * Matlistaenge + x1_Mat_vorh, drucker_y)
                     End If
                     If Radio_linke_Seite.Checked Then
-                        e.Graphics.DrawString(Str(Int(Versatz_oben * Rund_fak + 0.5) / Rund_fak), Drucker_Schrift, Brushes.Black, 135 * Matlistaenge + x1_Mat_vorh, drucker_y)
+                        e.Graphics.DrawString(Str(Int((Versatz_oben * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 135 * Matlistaenge + x1_Mat_vorh, drucker_y)
                         e.Graphics.DrawString(Str(Int((breite_x_aB * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 325 * Matlistaenge + x1_Mat_vorh, drucker_y)
                     End If
                 End If
                 If NGAUB < 0 And NDACH < 0 Then
-                    Bandlaenge_Schar = Laenge_A_Zuschn + Versatz_unten
+                    Bandlaenge_Schar = Laenge_A_Zuschn - Versatz_unten
                     If Radio_rechte_Seite.Checked Then
                         e.Graphics.DrawString(Str(Int((Versatz_unten * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 135 * Matlistaenge + x1_Mat_vorh, drucker_y)
                         e.Graphics.DrawString(Str(Int((Versatz_oben * Rund_fak - 0.5) * -1) / Rund_fak), Drucker_Schrift, Brushes.Black, 170 * Matlistaenge + x1_Mat_vorh, drucker_y)

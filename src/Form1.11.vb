@@ -95,7 +95,7 @@ Partial Public Class Form1
             Input(1, W_unten)
             ' Val reads only the leading number of the text and returns 0 for an empty box, so "12
             ' cm" compares as 12.
-            If HOEHE <> Val(TextBox_Laenge_vorn.Text) Then GoTo Erg_Geaendert_ja
+            If HOEHE <> CSng(Val(TextBox_Laenge_vorn.Text)) Then GoTo Erg_Geaendert_ja
             ' Only the fields used by the stored input mode are compared. Boxes of other modes may
             ' differ without counting as a change.
             If Art_Mass_Eingabe = "drei Seiten" Then
@@ -135,23 +135,23 @@ Partial Public Class Form1
             ' After a mismatch the remaining fields are left unread. That is harmless because the
             ' file is closed at the label.
             Input(1, Bandbreite)
-            If Bandbreite <> Val(TextBox_Bandbreite.Text) Then GoTo Erg_Geaendert_ja
+            If Bandbreite <> CSng(Val(TextBox_Bandbreite.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, Grossfalz)
-            If Grossfalz <> Val(TextBox_gr_Falz.Text) Then GoTo Erg_Geaendert_ja
+            If Grossfalz <> CSng(Val(TextBox_gr_Falz.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, Kleinfalz)
-            If Kleinfalz <> Val(TextBox_kl_Falz.Text) Then GoTo Erg_Geaendert_ja
+            If Kleinfalz <> CSng(Val(TextBox_kl_Falz.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, Dehnungsabstand)
-            If Dehnungsabstand <> Val(TextBox_Falzdehnung.Text) Then GoTo Erg_Geaendert_ja
+            If Dehnungsabstand <> CSng(Val(TextBox_Falzdehnung.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, DeckBREITE)
-            If DeckBREITE <> Val(TextBox_Deckbreite.Text) Then GoTo Erg_Geaendert_ja
+            If DeckBREITE <> CSng(Val(TextBox_Deckbreite.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, ZUGABS1)
-            If ZUGABS1 <> Val(TextBox_Zugabe_vorn.Text) Then GoTo Erg_Geaendert_ja
+            If ZUGABS1 <> CSng(Val(TextBox_Zugabe_vorn.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, ZUGABSUNT)
-            If ZUGABSUNT <> Val(TextBox_Zugabe_unten.Text) Then GoTo Erg_Geaendert_ja
+            If ZUGABSUNT <> CSng(Val(TextBox_Zugabe_unten.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, ZUGABSOB)
-            If ZUGABSOB <> Val(TextBox_Zugabe_oben.Text) Then GoTo Erg_Geaendert_ja
+            If ZUGABSOB <> CSng(Val(TextBox_Zugabe_oben.Text)) Then GoTo Erg_Geaendert_ja
             Input(1, DeckBREITE1)
-            If DeckBREITE1 <> Val(TextBox_Breite_erste_Schar.Text) Then GoTo Erg_Geaendert_ja
+            If DeckBREITE1 <> CSng(Val(TextBox_Breite_erste_Schar.Text)) Then GoTo Erg_Geaendert_ja
             SEITE = LineInput(1)
             If Radio_rechte_Seite.Checked = True And SEITE <> "rechts" Then GoTo Erg_Geaendert_ja
             If Radio_linke_Seite.Checked = True And SEITE <> "links" Then GoTo Erg_Geaendert_ja
@@ -163,7 +163,7 @@ Partial Public Class Form1
             If Radio_Einheit_cm.Checked = True And Einheit <> " cm" Then GoTo Erg_Geaendert_ja
             If Radio_Einheit_mm.Checked = True And Einheit <> " mm" Then GoTo Erg_Geaendert_ja
             Input(1, Mass_Seitenblech)
-            If Mass_Seitenblech <> Val(Text_h_bis_Wasserlauf.Text) Then GoTo Erg_Geaendert_ja
+            If Mass_Seitenblech <> CSng(Val(Text_h_bis_Wasserlauf.Text)) Then GoTo Erg_Geaendert_ja
             FileClose(1)
             ' Reached only when every compared field matched.
             Werte_wurden_geaendert = "nein"

@@ -179,6 +179,13 @@ Partial Public Class Form1
         Call Alle_Ausgabefelder_ausschalten()
         Picture_Monitor_Uebersicht.Visible = False
 
+        ' In demo mode the panel width is set to the same physical width for each unit: 40 here in
+        ' cm, 400 in the mm handler. It is set before the recalculation, which reads the box.
+        If DEMO = "ja" Then
+            Bandbreite = 40
+            TextBox_Bandbreite.Text = Str(Bandbreite)
+        End If
+
         Call Werte_vom_Monitor_holen()
 
         Picture_Monitor_Uebersicht.Visible = True
@@ -186,19 +193,17 @@ Partial Public Class Form1
         GroupBox1.Text = ("2. Gaubenmaße (cm)")
         GroupBox2.Text = ("3. Scharenmaße (cm)")
         GroupBox4.Text = ("4. sonstige Angaben in cm")
-
-        ' In demo mode the panel width is set to the same physical width for each unit: 40 here in
-        ' cm, 400 in the mm handler.
-        If DEMO = "ja" Then
-            Bandbreite = 40
-            TextBox_Bandbreite.Text = Str(Bandbreite)
-        End If
     End Sub
 
     Private Sub Radio_Einheit_mm_MouseUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles Radio_Einheit_mm.MouseUp
         Text_Einheitenhinweis.Visible = True
         Call Alle_Ausgabefelder_ausschalten()
         Picture_Monitor_Uebersicht.Visible = False
+
+        If DEMO = "ja" Then
+            Bandbreite = 400
+            TextBox_Bandbreite.Text = Str(Bandbreite)
+        End If
 
         Call Werte_vom_Monitor_holen()
 
@@ -207,11 +212,6 @@ Partial Public Class Form1
         GroupBox1.Text = ("2. Gaubenmaße (mm)")
         GroupBox2.Text = ("3. Scharenmaße (mm)")
         GroupBox4.Text = ("4. sonstige Angaben in mm")
-
-        If DEMO = "ja" Then
-            Bandbreite = 400
-            TextBox_Bandbreite.Text = Str(Bandbreite)
-        End If
 
     End Sub
 

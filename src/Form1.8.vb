@@ -652,11 +652,11 @@ Partial Public Class Form1
             If NDACH = 0 Then
                 Wassserlaueufin = Lange_der_Dachseite_oben1
                 If Radio_rechte_Seite.Checked = True Then
-                    e.Graphics.DrawString(Str(Int(((Dach_Seitenblech_unten_und_rechts1) - 0.5) * 10 * -1) / 10), SchriftA, Brushes.Black, 170 * xZahlmass + NebenmassLinieLinks, Halbabstand)
-                    e.Graphics.DrawString(Str(Int(((Mabs1) - 0.5) * 10 * -1) / 10), SchriftA, Brushes.Black, 360 * xZahlmass + NebenmassLinieLinks, Halbabstand)
+                    e.Graphics.DrawString(Str(Int((Dach_Seitenblech_unten_und_rechts1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 170 * xZahlmass + NebenmassLinieLinks, Halbabstand)
+                    e.Graphics.DrawString(Str(Int((Mabs1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 360 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                 End If
                 If Radio_linke_Seite.Checked = True Then
-                    e.Graphics.DrawString(Str(Int(Dach_Seitenblech_unten_und_rechts1 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
+                    e.Graphics.DrawString(Str(Int((Dach_Seitenblech_unten_und_rechts1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int((Mabs1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 325 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                 End If
             End If
@@ -665,8 +665,8 @@ Partial Public Class Form1
             ' When both angles are negative, both slant values are negative and are printed as
             ' magnitudes.
             If NGAUB < 0 And NDACH < 0 Then
+                Wassserlaueufin = Lange_der_Dachseite_oben1 - Dach_Seitenblech_oben_und_links1
                 If Radio_rechte_Seite.Checked = True Then
-                    Wassserlaueufin = Lange_der_Dachseite_oben1 + Dach_Seitenblech_oben_und_links1
                     e.Graphics.DrawString(Str(Int((Dach_Seitenblech_oben_und_links1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int((Dach_Seitenblech_unten_und_rechts1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 170 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int((Mabs2 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 325 * xZahlmass + NebenmassLinieLinks, Halbabstand)

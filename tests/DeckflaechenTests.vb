@@ -12,8 +12,7 @@ Public Class DeckflaechenTests
         Assert.True(Zeigt(rechts, " 125 cm", gedreht:=True))
         Anpassungen_pruefen(f, f.Picture_Ausgabe_Deckflaeche)
 
-        f.Radio_linke_Seite.Checked = True
-        Maus(f.Radio_linke_Seite)
+        Waehlen(f.Radio_linke_Seite)
         Klicken(f.Button_Ausgabe_Deckflaeche)
         Dim links = Zeichnen(f.Picture_Ausgabe_Deckflaeche)
         Assert.True(Zeigt(links, "Nr 1, Br: 32", fett))

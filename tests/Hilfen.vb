@@ -57,6 +57,13 @@ Friend Module Hilfen
         Ausloesen(ziel, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
     End Sub
 
+    ''' <summary>A click on an option: it takes the focus, is checked, and the mouse is let go.</summary>
+    Sub Waehlen(knopf As RadioButton)
+        knopf.Focus()
+        knopf.Checked = True
+        Ausloesen(knopf, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
     ''' <summary>Types a new value into a box and leaves it, which starts the recalculation.</summary>
     Sub Eingeben(feld As TextBox, wert As String)
         feld.Focus()
@@ -164,8 +171,7 @@ Friend Module Vorlagen
 
     ''' <summary>Mode "Länge der Vorderseite und beide Winkel vorn" with the given length and pitches.</summary>
     Sub Winkelmodus(f As Form1, vorn As String, oben As String, unten As String)
-        f.Radio_vorn_plus_2Winkel.Checked = True
-        Maus(f.Radio_vorn_plus_2Winkel)
+        Waehlen(f.Radio_vorn_plus_2Winkel)
         Eingeben(f.TextBox_aussen_Winkel_oben, oben)
         Eingeben(f.TextBox_aussen_Winkel_unten, unten)
         Eingeben(f.TextBox_Laenge_vorn, vorn)
