@@ -150,14 +150,6 @@ Friend Module Hilfen
         Next
         Return False
     End Function
-
-    Function Tintenmenge(bild As Bitmap) As Integer
-        Dim n = 0
-        For Each wert In Tinte(bild)
-            If wert > 100 Then n += 1
-        Next
-        Return n
-    End Function
 End Module
 
 Friend Module Vorlagen
