@@ -443,6 +443,8 @@ Partial Public Class Form1
         DruckseiteBis = CommonDialog1Print.PrinterSettings.ToPage()
         DruckExemplare = CommonDialog1Print.PrinterSettings.Copies()
 
+        PrintDocument1.PrinterSettings.PrinterName = CommonDialog1Print.PrinterSettings.PrinterName
+
         ' Each copy is a separate PrintDocument1.Print call, so Copies = 3 starts three print
         ' jobs, and with Copies below 1 nothing prints. Option Strict Off lets the Object bound be
         ' converted to Integer at run time.
