@@ -234,6 +234,7 @@ Partial Public Class Form1
             ' exceed DeckBREITE: an extent of 240.25 gives a quotient of 4.005, so 5 strips
             ' and a remainder of 50.25.
             Breitenrest_Eckfalz = Skizz_skalierte_x_laenge - DeckBREITE1 - (anzahl_scharen - 2) * DeckBREITE
+            If anzahl_scharen = 1 Then Breitenrest_Eckfalz = Skizz_skalierte_x_laenge
 
             Dim y_faktor As Single
             Dim x_faktor As Single
@@ -411,6 +412,7 @@ Partial Public Class Form1
             Dim Breitenrest_Eckfalz_D As Single
             anzahl_scharen_D = Int((Skizz_skalierte_x_laenge_D - DeckBREITE1) / DeckBREITE + 0.99) + 1
             Breitenrest_Eckfalz_D = Skizz_skalierte_x_laenge_D - DeckBREITE1 - (anzahl_scharen_D - 2) * DeckBREITE
+            If anzahl_scharen_D = 1 Then Breitenrest_Eckfalz_D = Skizz_skalierte_x_laenge_D
 
             Dim AzwS_breite As Single
             Dim x_v_Stern_s As Single
@@ -1017,6 +1019,7 @@ Partial Public Class Form1
             Dim Breitenrest_Eckfalz_Z As Single
             anzahl_scharen_Z = Int((Skizz_skalierte_x_laenge_Z - DeckBREITE1) / DeckBREITE + 0.99) + 1
             Breitenrest_Eckfalz_Z = Skizz_skalierte_x_laenge_Z - DeckBREITE1 - (anzahl_scharen_Z - 2) * DeckBREITE
+            If anzahl_scharen_Z = 1 Then Breitenrest_Eckfalz_Z = Skizz_skalierte_x_laenge_Z
 
             Dim AzwS_breite As Single
             Dim x_v_Stern_s As Single
@@ -2060,6 +2063,7 @@ Partial Public Class Form1
             Dim Breitenrest_Eckfalz As Single
             anzahl_scharen = Int((Skizz_skalierte_x_laenge - DeckBREITE1) / DeckBREITE + 0.99) + 1
             Breitenrest_Eckfalz = Skizz_skalierte_x_laenge - DeckBREITE1 - (anzahl_scharen - 2) * DeckBREITE
+            If anzahl_scharen = 1 Then Breitenrest_Eckfalz = Skizz_skalierte_x_laenge
 
             Dim skizzenfaktor As Integer
             Dim y_H_korr As Single

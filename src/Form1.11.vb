@@ -110,7 +110,7 @@ Partial Public Class Form1
                 Else
                     If Str(Format(W_oben, ".0")) <> Val(TextBox_innen_Winkel_oben.Text) Then GoTo Erg_Geaendert_ja
                 End If
-                If Winkel_Eingabe_unten <> "Dach-Neigung" Then
+                If Winkel_Eingabe_unten = "Dach-Neigung" Then
                     If Str(Format(NDACH, ".0")) <> Val(TextBox_aussen_Winkel_unten.Text) Then GoTo Erg_Geaendert_ja
                 Else
                     If Str(Format(W_unten, ".0")) <> Val(TextBox_innen_Winkel_unten.Text) Then GoTo Erg_Geaendert_ja
@@ -126,7 +126,7 @@ Partial Public Class Form1
             End If
             If Art_Mass_Eingabe = "Seiten vorn und unten Winkel unten" Then
                 If Str(Format(LDACH, ".0")) <> Val(TextBox_Laenge_unten.Text) Then GoTo Erg_Geaendert_ja
-                If Winkel_Eingabe_unten <> "Dach-Neigung" Then
+                If Winkel_Eingabe_unten = "Dach-Neigung" Then
                     If Str(Format(NDACH, ".0")) <> Val(TextBox_aussen_Winkel_unten.Text) Then GoTo Erg_Geaendert_ja
                 Else
                     If Str(Format(W_unten, ".0")) <> Val(TextBox_innen_Winkel_unten.Text) Then GoTo Erg_Geaendert_ja

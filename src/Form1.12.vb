@@ -52,6 +52,7 @@ Partial Public Class Form1
         Dim Breitenrest_Eckfalz_D As Single
         anzahl_scharen_D = Int((Skizz_skalierte_x_laenge_D - DeckBREITE1) / DeckBREITE + 0.99) + 1
         Breitenrest_Eckfalz_D = Skizz_skalierte_x_laenge_D - DeckBREITE1 - (anzahl_scharen_D - 2) * DeckBREITE
+        If anzahl_scharen_D = 1 Then Breitenrest_Eckfalz_D = Skizz_skalierte_x_laenge_D
 
         Dim AzwS_breite As Single
         Dim x_v_Stern_s As Single

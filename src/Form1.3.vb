@@ -244,8 +244,8 @@ Partial Public Class Form1
         ' go back to the dialog.
         If Temp_Datei_Schreiben = "ja" Then 'Temporäre Datei soll geschrieben werden
             Temp_Datei_Schreiben = "nein"
-            ' Any later error, including one while writing, jumps to the end of the sub without a
-            ' message.
+            ' Any later error, including one while writing, jumps to ERR_Speichervorgang_abgebrochen,
+            ' which reports the failure for every file but this working copy.
             On Error GoTo ERR_Speichervorgang_abgebrochen
             FILENAME = "Arbeitswerte.tmp"
         Else '  speichern unter 
@@ -317,16 +317,18 @@ Partial Public Class Form1
         PrintLine(1, Mass_Seitenblech)
 
         FileClose(1)
+        Exit Sub
 
 ERR_Speichervorgang_abgebrochen:
+        If FILENAME <> "Arbeitswerte.tmp" Then MsgBox("Die Datei " & FILENAME & " konnte nicht gespeichert werden.")
 
     End Sub
 
     ''' <summary>
     ''' Loads a value file, puts every value on screen, sets the unit and starts the calculation.
     ''' For the sample project, Werte_des_MusterProjekts_holen goes from "ja" to "aktiv" and ends as
-    ''' "o.k." or "nicht möglich". Any read error, also for a chosen file, jumps to
-    ''' GoToRückkehr_passiv without a message.
+    ''' "o.k." or "nicht möglich". Any read error jumps to GoToRückkehr_passiv, which reports it
+    ''' for a chosen file only.
     ''' </summary>
     Private Sub Projekt_von_Datei_Holen_und_auf_Monitor_bringen()
 
@@ -567,6 +569,7 @@ GoToRückkehr_passiv:
         ' Also reached on a wrong sample header. Closing file 1 here keeps the next FileOpen(1,
         ' ...) from failing on a file number that is still in use.
         FileClose(1)
+        If Werte_des_MusterProjekts_holen <> "aktiv" Then MsgBox("Die Datei enthält keine Werte für Gauben oder sie ist beschädigt. (2)")
         Werte_des_MusterProjekts_holen = "nicht möglich"
 
     End Sub

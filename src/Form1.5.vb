@@ -91,9 +91,10 @@ Partial Public Class Form1
             Radio_InnenWinkel_unten.Enabled = False
 
 
-            ' Only the outer box of the upper angle is enabled here. The lower length and both
-            ' lower angle boxes stay disabled.
-            TextBox_aussen_Winkel_oben.Enabled = True
+            ' Of the two upper angle boxes only the one its radio button selects is enabled. The
+            ' lower length and both lower angle boxes stay disabled.
+            TextBox_aussen_Winkel_oben.Enabled = Radio_Neigung_oben.Checked
+            TextBox_innen_Winkel_oben.Enabled = Radio_InnenWinkel_oben.Checked
             TextBox_Laenge_unten.Enabled = False
             TextBox_aussen_Winkel_unten.Enabled = False
             TextBox_innen_Winkel_unten.Enabled = False
@@ -122,9 +123,10 @@ Partial Public Class Form1
             TextBox_aussen_Winkel_oben.Enabled = False
             TextBox_innen_Winkel_oben.Enabled = False
             TextBox_Laenge_unten.Enabled = True
-            ' Mirror of the upper mode: the lower length and the lower outer angle are enabled,
-            ' and all upper inputs are disabled.
-            TextBox_aussen_Winkel_unten.Enabled = True
+            ' Mirror of the upper mode: the lower length and the lower angle box its radio button
+            ' selects are enabled, and all upper inputs are disabled.
+            TextBox_aussen_Winkel_unten.Enabled = Radio_Neigung_unten.Checked
+            TextBox_innen_Winkel_unten.Enabled = Radio_InnenWinkel_unten.Checked
 
 
             Label_Laenge_unten.Top = 72

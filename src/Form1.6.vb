@@ -226,6 +226,7 @@ Partial Public Class Form1
         ' In the example 100 - 20 - 2 * 30 = 20, so the widths are 20, 30, 30, 20. A remainder
         ' below the 0.99 threshold widens the last strip instead of adding one.
         LDSchar_letzte = HoeheUSGes - DeckBREITE1 - ((LAnzahl_Scharen - 2) * DeckBREITE)
+        If LAnzahl_Scharen = 1 Then LDSchar_letzte = HoeheUSGes
         Dim HoeheOFF As Single
         Dim Zwanz_x As Single
         Dim Zwanz_y As Single

@@ -67,9 +67,10 @@ Partial Public Class Form1
         ' / 25 = 2.8, then Int(3.79) + 1 = 4. If Deck_horizontal is below DeckBREITE1, the result
         ' is 1 and the first pass is also the last.
         Anzahl_Scharen = Int((Deck_horizontal - DeckBREITE1) / DeckBREITE + 0.99) + 1
-        ' What is left for the last strip. With the numbers above: 100 - 30 - 2 * 25 = 20. With a
-        ' single strip it becomes Deck_horizontal - DeckBREITE1 + DeckBREITE.
+        ' What is left for the last strip. With the numbers above: 100 - 30 - 2 * 25 = 20. A
+        ' single strip covers the whole Deck_horizontal.
         Breite1 = Deck_horizontal - DeckBREITE1 - (Anzahl_Scharen - 2) * DeckBREITE ' VORGEZOGENE BERECHNUNG
+        If Anzahl_Scharen = 1 Then Breite1 = Deck_horizontal
         ' This is only a layout spacing for the sketch, not a cut size.
         Breite_mittl = Bandbreite / 3 * Zuschn_AzwS_Faktor + Grossfalz + Kleinfalz
         Skizze_links = 20

@@ -397,6 +397,7 @@ Partial Public Class Form1
         ' full inner strips. With the numbers above, 250 - 50 - 3 * 60 = 20. When the division
         ' comes out even, for example Dy1 = 230, sd equals a full DeckBREITE of 60.
         sd = Dy1 - DeckBREITE1 - ((Anzahl - 2) * DeckBREITE)
+        If Anzahl = 1 Then sd = Dy1
 
         ' The allowance across the top end is measured along the slanted edge. Dividing by the
         ' cosine stretches it to that edge, and the tangent term shifts it by the first edge's

@@ -423,8 +423,8 @@ Partial Public Class Form1
             Exit Sub              'wenn keine Ausgabe zum Druck bereit steht, raus hier!
         End If
 
-        ' From here on, any runtime error in the dialog or in printing jumps to Abbrechen and ends
-        ' the sub without any message.
+        ' From here on, any runtime error in the dialog or in printing jumps to Abbrechen, which
+        ' tells the user that printing failed.
         On Error GoTo Abbrechen
         Dim PrintDialogBoxErgebnis As Windows.Forms.DialogResult    'Ergebnis der Druckdialogbox: OK oder Cancel
         PrintDialogBoxErgebnis = CommonDialog1Print.ShowDialog()    'Druckdialogbox wird gezeigt
@@ -451,8 +451,10 @@ Partial Public Class Form1
         For DruckZaehler = 1 To DruckExemplare
             PrintDocument1.Print()
         Next
+        Exit Sub
 
 Abbrechen:
+        MsgBox("Der Druck ist fehlgeschlagen.")
     End Sub
 
 End Class

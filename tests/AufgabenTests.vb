@@ -64,7 +64,13 @@ Public Class AufgabenTests
         Waehlen(f.Radio_InnenWinkel_unten)
         Eingeben(f.TextBox_innen_Winkel_unten, "50")
         Assert.Equal("40", f.TextBox_aussen_Winkel_unten.Text.Trim())
+        ' The modes with one known angle keep the chosen inner angle box, and its outer box off.
+        For Each modus In {f.Radio_Laenge_und_Winkel_oben, f.Radio_Laenge_und_Winkel_unten}
+            Waehlen(modus)
+            Assert.False(f.TextBox_aussen_Winkel_oben.Enabled Or f.TextBox_aussen_Winkel_unten.Enabled)
+        Next
 
+        Waehlen(f.Radio_vorn_plus_2Winkel)
         Waehlen(f.Radio_Neigung_oben)
         Eingeben(f.TextBox_aussen_Winkel_oben, "12")
         Assert.Equal("102", f.TextBox_innen_Winkel_oben.Text.Trim())
@@ -277,6 +283,17 @@ Public Class AufgabenTests
         f.Text_Objekt_Name.Text = "Neu"
         Rufe(f, "Wertangaben_Aenderung_pruefen")
         Assert.Equal("ja", Feld(f, "Werte_wurden_geaendert"))
+
+        ' A roof pitch typed in the modes that read it, with the window closed before leaving the box.
+        For Each modus In {f.Radio_vorn_plus_2Winkel, f.Radio_Laenge_und_Winkel_unten}
+            Waehlen(modus)
+            Setze(f, "Temp_Datei_Schreiben", "ja")
+            Rufe(f, "Projekt_in_Datei_schreiben")
+            f.TextBox_aussen_Winkel_unten.Text = "30"
+            Rufe(f, "Wertangaben_Aenderung_pruefen")
+            Assert.Equal("ja", Feld(f, "Werte_wurden_geaendert"))
+            f.TextBox_aussen_Winkel_unten.Text = "35.1"
+        Next
         f.Dispose()
     End Sub
 End Class

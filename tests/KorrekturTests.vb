@@ -26,6 +26,18 @@ Public Class KorrekturTests
     End Sub
 
     <Fact>
+    Sub Eine_einzige_Schar_deckt_die_ganze_Breite()
+        ' 24 cm wide, narrower than the first strip of 34.5: its cover is 24 less the 0.5 gap.
+        Dim f = Starten(Vorlage("", 50, 30, 40))
+        Eingeben(f.TextBox_Zugabe_vorn, "2.5")
+        Klicken(f.Button_Ausgabe_Zuschnitte)
+        Assert.True(Zeigt(Zeichnen(f.Picture_Ausgabe_Zuschnitt), "Nr 1, Br: 32", New Font("Arial", 8, FontStyle.Bold)))
+        Klicken(f.Button_Ausgabe_Kalkul_Werte)
+        Assert.True(Zeigt(Zeichnen(f.Picture_Ausgabe_Kalkulationswerte), " 23.5"))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Sub Kalkulation_mit_waagerechtem_Dachanschluss_zeigt_die_Versaetze_als_Betrag()
         ' Neigung unten 0, oben -30: C or D is 40 x tan 30 = 23.1 and c or d is 32 x tan 30 = 18.5.
         Dim f = Starten()
