@@ -2,37 +2,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "Start"
-    Friend WithEvents Button_nach_links As System.Windows.Forms.Button
-    Friend WithEvents Button_nach_rechts As System.Windows.Forms.Button
-    Friend WithEvents Button_zuruecksetzen As System.Windows.Forms.Button
-    Friend WithEvents Text_Objekt_Bemerkung_1 As System.Windows.Forms.TextBox
-    Friend WithEvents Text_Objekt_Name As System.Windows.Forms.TextBox
-    Friend WithEvents Button_Eingabe_Projektdaten_erweitern As System.Windows.Forms.Button
-    Friend WithEvents Label26 As System.Windows.Forms.Label
-    Friend WithEvents Button_Ansicht_drucken As System.Windows.Forms.Button
-    Friend WithEvents Button_oben_ausrichten As System.Windows.Forms.Button
-    Friend WithEvents Button_mittig_ausrichten As System.Windows.Forms.Button
-    Friend WithEvents Button_unten_ausrichten As System.Windows.Forms.Button
-    Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents Label28 As System.Windows.Forms.Label
-    Friend WithEvents Label29 As System.Windows.Forms.Label
-    Friend WithEvents Check_10_fach As System.Windows.Forms.CheckBox
-    Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents Label31 As System.Windows.Forms.Label
-    Friend WithEvents Label32 As System.Windows.Forms.Label
-    Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
-    Friend WithEvents Button_Vorlage_Speichern As System.Windows.Forms.Button
-    Friend WithEvents Text_Meldung_Kalkul As System.Windows.Forms.TextBox
-    Friend WithEvents Text_h_bis_Wasserlauf As System.Windows.Forms.TextBox
-    Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents Label34 As System.Windows.Forms.Label
-    Friend WithEvents Button_AzwS_plus As System.Windows.Forms.Button
-    Friend WithEvents Button_AzwS_minus As System.Windows.Forms.Button
-
-
-#End Region
-
     Private Art_Mass_Eingabe As String
     ''' <summary>
     ''' Lengths, angles and factors are held as Single, which keeps about seven significant digits.
