@@ -1,7 +1,4 @@
 Option Strict Off
-Imports System.Drawing.Imaging
-Imports System.Drawing.Printing
-Imports System.Math
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

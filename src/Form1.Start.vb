@@ -1,10 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports VB = Microsoft.VisualBasic
-Imports System.Drawing.Printing
-
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
