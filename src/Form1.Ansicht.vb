@@ -431,13 +431,9 @@ Partial Public Class Form1
             Exit Sub              'wenn Cancel gedrückt wird, raus hier!
         End If
 
-        Dim DruckseiteVon As Object
-        Dim DruckseiteBis As Object
         Dim DruckExemplare As Object
         Dim DruckZaehler As Integer
 
-        DruckseiteVon = CommonDialog1Print.PrinterSettings.FromPage()
-        DruckseiteBis = CommonDialog1Print.PrinterSettings.ToPage()
         DruckExemplare = CommonDialog1Print.PrinterSettings.Copies()
 
         PrintDocument1.PrinterSettings.PrinterName = CommonDialog1Print.PrinterSettings.PrinterName

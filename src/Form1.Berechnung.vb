@@ -288,12 +288,7 @@ Partial Public Class Form1
     Private Sub Picture_Monitor_Uebersicht_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Picture_Monitor_Uebersicht.Paint
 
 #Region "1. Schrift festlegen"
-        Dim Schrift_Mini As New Font("Arial", 8) ' (Das ist die Schriftart, die Größe)
         Dim Schrift_Normal As New Font("Arial", 10) ' (Das ist die Schriftart, die Größe)
-        Dim Schrift_Mini_Fett As New Font("Arial", 8, FontStyle.Bold)
-        Dim Schrift_Normal_Fett As New Font("Arial", 10, FontStyle.Bold)
-        Dim Schrift_Mini_Fett_Unterstrichen As New Font("Arial", 8, FontStyle.Bold Or FontStyle.Underline)
-        Dim Schrift_Normal_Fett_Unterstrichen As New Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline)
 #End Region
         ' The pens must already exist when the box first paints, because setting Width on a field
         ' that is Nothing throws.

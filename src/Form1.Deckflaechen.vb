@@ -23,10 +23,9 @@ Partial Public Class Form1
         Zeile += (M_zeile * 1.5) : e.Graphics.DrawString("Deckflächen der Scharen", fettue_Schrift, Brushes.Black, 15, Zeile) : e.Graphics.DrawString("(ohne Zugaben)", Drucker_Schrift, Brushes.Black, 190, Zeile)
 
         Dim s_alpha_D, s_beta_D As Single
-        Dim c_alpha_D, c_beta_D As Single
+        Dim c_beta_D As Single
         Dim t_alpha_D, t_beta_D As Single
         s_alpha_D = Sin(NGAUB * PI / 180)
-        c_alpha_D = Cos(NGAUB * PI / 180)
         t_alpha_D = Tan(NGAUB * PI / 180)
         s_beta_D = Sin(NDACH * PI / 180)
         c_beta_D = Cos(NDACH * PI / 180)

@@ -16,7 +16,6 @@ Partial Public Class Form1
         Dim Normal_Schrift As New Font("Arial", 10)
         Dim fett_Schrift As New Font("Arial", 8, FontStyle.Bold)
         Dim fette_Schrift As New Font("Arial", 10, FontStyle.Bold)
-        Dim fettu_Schrift As New Font("Arial", 8, FontStyle.Bold Or FontStyle.Underline)
         Dim fettue_Schrift As New Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline)
         ' schwarzeLinie and roteLinie are not local, and the widths set further down persist,
         ' so each page starts by resetting them to 1.
@@ -383,10 +382,9 @@ Partial Public Class Form1
             End If
 
             Dim s_alpha_D, s_beta_D As Single
-            Dim c_alpha_D, c_beta_D As Single
+            Dim c_beta_D As Single
             Dim t_alpha_D, t_beta_D As Single
             s_alpha_D = Sin(NGAUB * PI / 180)
-            c_alpha_D = Cos(NGAUB * PI / 180)
             t_alpha_D = Tan(NGAUB * PI / 180)
             s_beta_D = Sin(NDACH * PI / 180)
             c_beta_D = Cos(NDACH * PI / 180)
@@ -2357,7 +2355,6 @@ Partial Public Class Form1
             Dim Abschnitt_vorn As Single
             Dim Flaeche_Zwickel As Single
             Dim Flaeche_Wasserlauf As Single
-            Dim Hoehe_Seitenblech As Single
             Dim Flaeche_netto_m2 As Single
             Dim Flaeche_Wasserlauf_m2 As Single
             Dim Flaeche_Aufmass_m2 As Single
@@ -2398,7 +2395,6 @@ Partial Public Class Form1
             Abschnitt_vorn = Mass_Seitenblech / t_vorn
             Flaeche_Zwickel = (Abschnitt_unten + Abschnitt_vorn) * Mass_Seitenblech / 2
             Flaeche_Wasserlauf = LDACH * Mass_Seitenblech + Flaeche_Zwickel
-            Hoehe_Seitenblech = Mass_Seitenblech * 1
             ' With a distance of 0, the area block is skipped and the material heading moves
             ' up to Mat_tab_logo + 40, so the two layouts do not overlap.
             If Mass_Seitenblech <> 0 Then

@@ -34,21 +34,17 @@ Partial Public Class Form1
         Dim zaehlen As Integer
 
         Dim WinkGAU, WinkOb As Single
-        Dim s, WinkFaFa, WinkOv, tonW_unten, tonW_oben, Fw1, Fw2, Fbackec, Kanstu, HoeSiF As Single
+        Dim s, WinkFaFa, WinkOv, tonW_unten, tonW_oben, Fw1, Fw2, Fbackec, Kanstu As Single
         Dim EinfalzFakDA, EinfalzVerlust, Fadazu, tonH, tonmag, tocos As Single
 
         Dim Rechte_Seite_Linke_Seite As String
 
         Dim SchriftA, Schriftart_normal, SchriftF As Font
-        Dim SchriftfettG As Font
-        Dim SchriftfettG_un As Font
         Dim SchriftG As Font
 
         SchriftA = New Font("Arial", 8)
         Schriftart_normal = New Font("Arial", 10)
         SchriftF = New Font("Arial", 8, FontStyle.Bold)
-        SchriftfettG = New Font("Arial", 10, FontStyle.Bold)
-        SchriftfettG_un = New Font("Arial", 8, FontStyle.Bold Or FontStyle.Underline)
         SchriftG = New Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline)
 
 
@@ -60,9 +56,6 @@ Partial Public Class Form1
 
         Dim Buchstaben_Spalte As Integer = 384
         Dim xSpalte_Buchstaben As Single = 15
-        Dim xSpalte_Zahlen As Single = 480
-        Dim xSpalte_Buchstaben_und_Zahlen As Single = 230
-        Dim xSpalte_Buchstaben_und_Zahlen_wink As Single = 430
         Dim Gun As Integer = 48
         ' The result, 233 px, is used below as the x offset of the cover-size sketch. Gun is the x
         ' offset of the cut-size sketch.
@@ -751,7 +744,6 @@ Partial Public Class Form1
 
         Kanstu = LDACH * Mass_Seitenblech + Fbackec 'hier wird die Fläche errechnet
 
-        HoeSiF = Mass_Seitenblech * 1
 
 
         ' The side-panel area block is drawn only for a nonzero distance. Otherwise, the material

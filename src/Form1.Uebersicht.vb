@@ -8,9 +8,7 @@ Partial Public Class Form1
     Private Sub Picture_Ausgabe_Uebersicht_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Picture_Ausgabe_Uebersicht.Paint
         Dim E_Font_01 As Font = New Font("Arial", 6)
         Dim E_Font_02 As Font = New Font("Arial", 8)
-        Dim E_Font_03 As Font = New Font("Arial", 6, FontStyle.Bold)
         Dim E_Font_04 As Font = New Font("Arial", 8, FontStyle.Bold)
-        Dim E_Font_05 As Font = New Font("Arial", 6, FontStyle.Underline Or FontStyle.Bold)
         Dim E_Font_06 As Font = New Font("Arial", 8, FontStyle.Underline Or FontStyle.Bold)
         ' The sketch loop changes the black pen's width, so each paint starts again at 1.
         schwarzeLinie.Width = 1
@@ -25,13 +23,8 @@ Partial Public Class Form1
         Kursor_start_x = 115
         Dim DruckBereich_x_abs1 As Single
         Dim DruckBereich_x_abs2 As Single
-        Dim DruckBereich_x_abs3 As Single
-        Dim DruckBereich_x_abs4 As Single
         ' Variablentext vom Bildschirm
         Dim DruckBereich_y_abs1 As Integer = 12
-        Dim DruckBereich_y_abs2 As Single
-        Dim DruckBereich_y_abs3 As Single
-        Dim DruckBereich_y_abs4 As Single
         ' Adressfeld beim Drucken
         Dim Kursor_start_y As Integer = 10
         e.Graphics.DrawString(Firmen_Name, E_Font_04, Brushes.Black, DruckBereich_x_spalte_3, Kursor_start_y)
@@ -185,13 +178,11 @@ Partial Public Class Form1
 
         Dim ygaub As Single
         Dim ydach As Single
-        Dim xgaub As Single
         Dim xdach As Single
         Dim WYukaerit As Single
         Dim WXdach As Single
         ' Angles are entered in degrees, while the Math functions take radians.
         ygaub = Math.Sin(NGAUB * PI / 180)
-        xgaub = Math.Cos(NGAUB * PI / 180)
         WYukaerit = Math.Tan(NGAUB * PI / 180)
         ydach = Math.Sin(NDACH * PI / 180)
         xdach = Math.Cos(NDACH * PI / 180)
@@ -227,7 +218,6 @@ Partial Public Class Form1
         ' below the 0.99 threshold widens the last strip instead of adding one.
         LDSchar_letzte = HoeheUSGes - DeckBREITE1 - ((LAnzahl_Scharen - 2) * DeckBREITE)
         If LAnzahl_Scharen = 1 Then LDSchar_letzte = HoeheUSGes
-        Dim HoeheOFF As Single
         Dim Zwanz_x As Single
         Dim Zwanz_y As Single
         DruckBereich_x_abs1 = 370

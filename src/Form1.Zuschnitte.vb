@@ -19,17 +19,14 @@ Partial Public Class Form1
         Dim Skizze_links, Skizze_oben As Single
         Dim X_min, Y_min As Single
         Dim X_plus_1, X_minus_1, X_plus_2, X_minus_2, Y_plus_1, Y_minus_1, Y_plus_2, Y_minus_2 As Single
-        Dim Rest_horizontal, Schraeg_Gaub, Schraeg_Dach, Scharversatz, Hoehe_Diff_1, Hoehe_Diff_2 As Single
+        Dim Rest_horizontal, Schraeg_Gaub, Schraeg_Dach, Scharversatz As Single
         Dim X_Schrgabst_gr, Y_Dachsenkr_gr, ScharNr_Br As Single
         Dim Zugabe_Grossfalz_Zwi, Zugabe_Kleinfalz_Zwi As Single
         Dim Falz_korr_X_plus_1, Falz_korr_Y_plus_1, Falz_korr_X_minus_1, Falz_korr_Y_minus_1, Falz_korr_X_plus_2, Falz_korr_Y_plus_2, Falz_korr_X_minus_2, Falz_korr_Y_minus_2 As Single
 
 
         Dim Schriftgroesse_4 As New Font("Arial", 8)
-        Dim Schriftgroesse_5 As New Font("Arial", 10)
         Dim Schriftgroesse_4_fett As New Font("Arial", 8, FontStyle.Bold)
-        Dim Schriftgroesse_5_fett As New Font("Arial", 10, FontStyle.Bold)
-        Dim Schriftgroesse_4_fett_unterstr As New Font("Arial", 8, FontStyle.Bold Or FontStyle.Underline)
         Dim Schriftgroesse_5_fett_unterstr As New Font("Arial", 10, FontStyle.Bold Or FontStyle.Underline)
 
         Dim M_zeile As Integer = 14
@@ -265,8 +262,6 @@ Partial Public Class Form1
             Falz_korr_Y_plus_2 = Y_plus_2 - Zugabe_Kleinfalz_Zwi
             Falz_korr_Y_minus_2 = Y_minus_2 + Zugabe_Grossfalz_Zwi
 
-            Hoehe_Diff_1 = Y_minus_1 - Y_plus_1
-            Hoehe_Diff_2 = Y_minus_2 - Y_plus_2
 
             ' The horizontal spacing between sketches grows with the strip number. Example:
             ' Breite_mittl 10 and Faktor 2 shift strip 3 by 60 px.

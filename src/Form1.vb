@@ -33,7 +33,6 @@ Partial Public Class Form1
     Private SEITE As String
     Private FALZRICHTUNG As String
 
-    Private Art_Ausgabe As String
     Private Rund_fak As Single
     Private Einheit As String
 
@@ -91,7 +90,6 @@ Partial Public Class Form1
 
 
     Private Mass_Seitenblech As Single
-    Private Meldetext As String
 
     Private Dreieck_Kontroll_Ergebnis As String
 
