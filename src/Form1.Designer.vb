@@ -1645,6 +1645,7 @@ Partial Class Form1
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Public WithEvents CommonDialog1Save As System.Windows.Forms.SaveFileDialog
     Public WithEvents CommonDialog1Open As System.Windows.Forms.OpenFileDialog
+    Public WithEvents CommonDialog1Print As System.Windows.Forms.PrintDialog
     Friend WithEvents Text_Meldefenster As TextBox
     Friend WithEvents Radio_Einheit_cm As RadioButton
     Friend WithEvents Radio_Einheit_mm As RadioButton

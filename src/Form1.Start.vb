@@ -4,8 +4,6 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Public WithEvents CommonDialog1Print As System.Windows.Forms.PrintDialog
-
     ' ANFANG Deklarieren der Variablen.
 
 
