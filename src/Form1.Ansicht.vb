@@ -284,7 +284,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Buttons_Ausgabe_Verändern_aus()
         'diese Sub blendet alle Funktionsbuttons untereinander aus. 
-        'Aufruf z.B. aus der Sub Druckansicht()
+        'Aufruf z.B. aus Button_Ausgabe_Uebersicht_Click()
         'Dies bewirkt, dass die Ausgabe nicht verändert werden kann, 
         'auch nicht versehentlich beim Ausdrucken.
         Button_groesser.Visible() = False
@@ -320,7 +320,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Buttons_Ausgabe_Verändern_an()
         'bei aufruf wieder alle Funktionsbuttons einblenden. 
-        'Aufruf z.B. aus der Sub Druckansicht()
+        'Aufruf z.B. aus Button_Ausgabe_Zuschnitte_Click()
 
         Button_groesser.Visible() = True
         Button_kleiner.Visible() = True

@@ -1,9 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "1. "
-#End Region
-
     ''' <summary>
     ''' Clears lengths, angles and object data. The mode, side and angle-type selections keep their
     ''' state.

@@ -4,15 +4,6 @@ Option Explicit On
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ' ANFANG Deklarieren der Variablen.
-
-
-    ' folgende Docken (Falzklammern im Kehlbereich).
-    ' an der Regenrinne genagelt/geschraubt wird und aus zwei Teilstücken besteht  (siehe Zeichnung dazu). 
-
-    ' ENDE Deklarieren der Variablen.
-
-
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Firmen_Name = "Firma Muster-Klempner"
         Firma_Strasse = "Oberstraße 57"
