@@ -126,7 +126,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Each box changes only its own fields, so the order of the two blocks has no effect.
     ''' </summary>
-    Private Sub Button_nach_links_Click_1(sender As Object, e As EventArgs) Handles Button_nach_links.Click
+    Private Sub Button_nach_links_Click(sender As Object, e As EventArgs) Handles Button_nach_links.Click
         'horizontale Verschiebung der Zeichnung nach 9 Uhr um 10px, beim Schalter 10fach gleich 100 px
 
         If Picture_Ausgabe_Zuschnitt.Visible Then             'ist PictureZuschnitt sichtbar...     
@@ -156,7 +156,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button_nach_rechts_Click_1(sender As Object, e As EventArgs) Handles Button_nach_rechts.Click
+    Private Sub Button_nach_rechts_Click(sender As Object, e As EventArgs) Handles Button_nach_rechts.Click
         'horizontale Verschiebung der Zeichnung nach 3 uhr um 10px, beim Schalter 10fach gleich 100 px...
 
         If Picture_Ausgabe_Zuschnitt.Visible Then      'ist PictureZuschnitt sichtbar...

@@ -17,7 +17,7 @@ Partial Public Class Form1
         Dim Zupafot, ZupafoL, Zupafot2, ZupafoL2 As Single
         Dim Lange_der_Dachseite_unten1, Lange_der_Dachseite_unten2, Lange_der_Dachseite_oben1, Lange_der_Dachseite_oben2 As Single
         Dim Dach_Seitenblech_unten_und_rechts, Dach_Seitenblech_unten_und_rechts1, Dach_Seitenblech_oben_und_links1 As Single
-        Dim Wassserlaueufin, Bandlaengeges, Bandlaengeges_Wasserlauf As Single
+        Dim Bandlaenge_Schar, Bandlaengeges, Bandlaengeges_Wasserlauf As Single
 
         Dim Deckbreite_Wasserlauf As Single
         Dim Zugabe_Wasserlauf_oben As Single
@@ -399,7 +399,7 @@ Partial Public Class Form1
 
         ' The totals start at zero on every repaint because this handler keeps no state between
         ' calls.
-        Wassserlaueufin = 0 : Bandlaengeges = 0 : Deckbreite_Wasserlauf = 0 : Bandlaengeges_Wasserlauf = 0
+        Bandlaenge_Schar = 0 : Bandlaengeges = 0 : Deckbreite_Wasserlauf = 0 : Bandlaengeges_Wasserlauf = 0
 
         ZusDy1 = Dy1
         ZusDy1_U = 0
@@ -586,10 +586,10 @@ Partial Public Class Form1
             e.Graphics.DrawString(Str(Int(Lange_der_Dachseite_unten1 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 255 * xZahlmass + NebenmassLinieLinks, Halbabstand)
             e.Graphics.DrawString(Str(Int(Lange_der_Dachseite_unten2 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 290 * xZahlmass + NebenmassLinieLinks, Halbabstand)
 
-            ' Wassserlaueufin is the rectangle length a strip is cut from. When both angles are
+            ' Bandlaenge_Schar is the rectangle length a strip is cut from. When both angles are
             ' positive, the top slant over the cut width is added to cut length A.
             If NGAUB > 0 And NDACH > 0 Then
-                Wassserlaueufin = Lange_der_Dachseite_oben1 + Dach_Seitenblech_unten_und_rechts1
+                Bandlaenge_Schar = Lange_der_Dachseite_oben1 + Dach_Seitenblech_unten_und_rechts1
 
                 If Radio_rechte_Seite.Checked = True Then
                     e.Graphics.DrawString(Str(Int(Dach_Seitenblech_oben_und_links1 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
@@ -609,7 +609,7 @@ Partial Public Class Form1
 
             ' With NGAUB = 0, tonG is 0, so only the columns derived from NDACH carry a value.
             If NGAUB = 0 Then
-                Wassserlaueufin = Lange_der_Dachseite_oben1
+                Bandlaenge_Schar = Lange_der_Dachseite_oben1
                 If Radio_rechte_Seite.Checked = True Then
                     e.Graphics.DrawString(Str(Int(Dach_Seitenblech_oben_und_links1 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int(Mabs2 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 325 * xZahlmass + NebenmassLinieLinks, Halbabstand)
@@ -621,7 +621,7 @@ Partial Public Class Form1
             End If
 
             If NGAUB < 0 And NDACH > 0 Then
-                Wassserlaueufin = Lange_der_Dachseite_oben1
+                Bandlaenge_Schar = Lange_der_Dachseite_oben1
                 If Radio_rechte_Seite.Checked = True Then
                     e.Graphics.DrawString(Str(Int(Dach_Seitenblech_oben_und_links1 * Rund_fak + 0.5) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     ' NGAUB < 0 here, so values scaled by tonG are negative. For a negative x,
@@ -642,7 +642,7 @@ Partial Public Class Form1
 
             ' With NDACH = 0, tonD is 0, so only the columns derived from NGAUB carry a value.
             If NDACH = 0 Then
-                Wassserlaueufin = Lange_der_Dachseite_oben1
+                Bandlaenge_Schar = Lange_der_Dachseite_oben1
                 If Radio_rechte_Seite.Checked = True Then
                     e.Graphics.DrawString(Str(Int((Dach_Seitenblech_unten_und_rechts1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 170 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int((Mabs1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 360 * xZahlmass + NebenmassLinieLinks, Halbabstand)
@@ -657,7 +657,7 @@ Partial Public Class Form1
             ' When both angles are negative, both slant values are negative and are printed as
             ' magnitudes.
             If NGAUB < 0 And NDACH < 0 Then
-                Wassserlaueufin = Lange_der_Dachseite_oben1 - Dach_Seitenblech_oben_und_links1
+                Bandlaenge_Schar = Lange_der_Dachseite_oben1 - Dach_Seitenblech_oben_und_links1
                 If Radio_rechte_Seite.Checked = True Then
                     e.Graphics.DrawString(Str(Int((Dach_Seitenblech_oben_und_links1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 135 * xZahlmass + NebenmassLinieLinks, Halbabstand)
                     e.Graphics.DrawString(Str(Int((Dach_Seitenblech_unten_und_rechts1 * Rund_fak - 0.5) * -1) / Rund_fak), SchriftA, Brushes.Black, 170 * xZahlmass + NebenmassLinieLinks, Halbabstand)
@@ -677,7 +677,7 @@ Partial Public Class Form1
             ' rectangle length. After that, even strips count only cut length B and odd strips
             ' only cut length A. zaehlen / 2 = Int(zaehlen / 2) is the even test.
             If zaehlen = 1 Then
-                Deckbreite_Wasserlauf = Wassserlaueufin
+                Deckbreite_Wasserlauf = Bandlaenge_Schar
             Else
 
                 If zaehlen / 2 = Int(zaehlen / 2) Then
@@ -710,7 +710,7 @@ Partial Public Class Form1
 
             ' Bandlaengeges sums each strip's full rectangle length (case a).
             ' Bandlaengeges_Wasserlauf sums the turned-strip estimate (case b).
-            Bandlaengeges = Bandlaengeges + Wassserlaueufin
+            Bandlaengeges = Bandlaengeges + Bandlaenge_Schar
             Bandlaengeges_Wasserlauf = Bandlaengeges_Wasserlauf + Deckbreite_Wasserlauf
 
         Next

@@ -179,11 +179,11 @@ Partial Public Class Form1
         Dim ygaub As Single
         Dim ydach As Single
         Dim xdach As Single
-        Dim WYukaerit As Single
+        Dim WYgaub As Single
         Dim WXdach As Single
         ' Angles are entered in degrees, while the Math functions take radians.
         ygaub = Math.Sin(NGAUB * PI / 180)
-        WYukaerit = Math.Tan(NGAUB * PI / 180)
+        WYgaub = Math.Tan(NGAUB * PI / 180)
         ydach = Math.Sin(NDACH * PI / 180)
         xdach = Math.Cos(NDACH * PI / 180)
         WXdach = Math.Tan(NDACH * PI / 180)
@@ -286,7 +286,7 @@ Partial Public Class Form1
             Dim DXverZ As Single
             ' How far each edge climbs across one strip: the strip width times the tangent of that
             ' edge's slope. For example, 30 at 20 degrees gives about 10.9.
-            DYverz = ScharBreite * WYukaerit
+            DYverz = ScharBreite * WYgaub
             DXverZ = ScharBreite * WXdach
 
 
