@@ -347,7 +347,7 @@ Partial Public Class Form1
 
         W_Breite_Monitor = W_Skizze_oben - W_Skizze_unten
 #End Region
-#Region "3. Umrechnungsfaktur ermitteln"
+#Region "3. Umrechnungsfaktor ermitteln"
         ' W_Skizze_rechts and W_Skizze_links receive the largest and smallest Y. Their difference
         ' is the sketch height.
         If W_Skizze_obenlinks_Y > W_Skizze_untenlinks_Y Then

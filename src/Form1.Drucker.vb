@@ -371,7 +371,7 @@ Partial Public Class Form1
         End If
 #End Region
 
-#Region "Decklaechen"
+#Region "Deckflaechen"
         If Picture_Ausgabe_Deckflaeche.Visible = True Then
             If Radio_rechte_Seite.Checked Then
                 e.Graphics.DrawString("Deckflächen der Scharen (rechte Seite, ohne Zugaben):", fette_Schrift, Brushes.Black, x1, drucker_y)
